@@ -42,8 +42,8 @@ L0:
         For i As Integer = 0 To MaxSeitoNum - 1
             ' Grid row i maps to sheet row i + 1, and question q to column q + 1.
             Form1.DataGridView1.Item(0, i).Value = Exobj.WorkSheets("データ入力欄").Cells(Val(txtQnum.Text) + 1, 2).Value
-            ' With q = 1 and i = 5 this opens MePath & "Q001\Seito005.jpg".
-            Form1.DataGridView1.Item(2, i).Value = Image.FromFile(MePath & "Q" & Val(txtQnum.Text).ToString("000") & "\" & "Seito" & i.ToString("000") & ".jpg")
+            ' With q = 1 and i = 5 this opens MePath & "Q001\Seito005.jpg" (with the platform's separator).
+            Form1.DataGridView1.Item(2, i).Value = Image.FromFile(MePath & "Q" & Val(txtQnum.Text).ToString("000") & IO.Path.DirectorySeparatorChar & "Seito" & i.ToString("000") & ".jpg")
 
             If i > 0 Then
                 Form1.DataGridView1.Item(3, i).Value = Exobj.WorkSheets("採点データ1").cells(i + 1, Val(txtQnum.Text) + 1).Value
