@@ -14,6 +14,10 @@ Public Class GradingTests
         Return Form1.DataGridView1.Item(column, row).Value
     End Function
 
+    Private Function GridColumn(ByVal column As Integer) As IEnumerable(Of Object)
+        Return Enumerable.Range(0, 4).Select(Function(row) Grid(column, row))
+    End Function
+
     ' Copies sample/ to a new folder, starts Form1 there, runs the job, then closes both forms.
     Private Sub InSample(ByVal job As Action(Of String))
         Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
@@ -23,7 +27,8 @@ Public Class GradingTests
         Try
             job(folder)
         Finally
-            Form2.Close()
+            ' Setting a default form to Nothing disposes it, without making a new one where the job closed it already.
+            ToraSaiten.My.MyProject.Forms.Form2 = Nothing
             Form1.Close()
         End Try
     End Sub
@@ -36,7 +41,7 @@ Public Class GradingTests
         End Using
         InSample(Sub(folder)
                      Assert.Equal(4, Form1.DataGridView1.Rows.Count)
-                     Assert.Equal({"正答", "1 青木", "2 佐藤", "3 鈴木"}, Enumerable.Range(0, 4).Select(Function(i) Grid(1, i)))
+                     Assert.Equal({"正答", "1 青木", "2 佐藤", "3 鈴木"}, GridColumn(1))
                      For i = 0 To 3
                          Assert.Equal(2.0, Grid(0, i))
                          Assert.IsType(Of Drawing.Bitmap)(Grid(2, i))
@@ -78,9 +83,9 @@ Public Class GradingTests
     Public Sub AllRightAndAllWrongMarkEveryStudentButTheKey()
         InSample(Sub(folder)
                      Form2.btnAllOk.PerformClick()
-                     Assert.Equal(New Object() {Nothing, 1, 1, 1}, Enumerable.Range(0, 4).Select(Function(i) Grid(3, i)))
+                     Assert.Equal(New Object() {Nothing, 1, 1, 1}, GridColumn(3))
                      Form2.AllBad.PerformClick()
-                     Assert.Equal(New Object() {Nothing, 0, 0, 0}, Enumerable.Range(0, 4).Select(Function(i) Grid(3, i)))
+                     Assert.Equal(New Object() {Nothing, 0, 0, 0}, GridColumn(3))
                  End Sub)
     End Sub
 
