@@ -7,7 +7,7 @@ Public Class Form2
     Private Sub btnBefore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBefore.Click
 
         ' Question numbers start at 1, so going back stops there.
-        If Val(txtQnum.Text) > 1 Then txtQnum.Text = txtQnum.Text - 1
+        If Val(txtQnum.Text) > 1 Then txtQnum.Text = Val(txtQnum.Text) - 1
 
     End Sub
 
@@ -15,10 +15,10 @@ Public Class Form2
         ' Setting Text runs txtQnum_TextChanged; if that load fails, the number steps back by one.
         On Error GoTo L0
         If Val(txtQnum.Text) >= MaxQNum - 1 Then Exit Sub
-        txtQnum.Text = txtQnum.Text + 1
+        txtQnum.Text = Val(txtQnum.Text) + 1
         Exit Sub
 L0:
-        txtQnum.Text = txtQnum.Text - 1
+        txtQnum.Text = Val(txtQnum.Text) - 1
     End Sub
 
     Private Sub btnAllOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAllOk.Click
@@ -35,6 +35,9 @@ L0:
     End Sub
 
     Private Sub txtQnum_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtQnum.TextChanged
+
+        ' Only a question that exists is loaded: while the box is cleared or retyped, the grid keeps the last one.
+        If Val(txtQnum.Text) < 1 Or Val(txtQnum.Text) >= MaxQNum Then Exit Sub
 
         Form1.DataGridView1.Top = 0
         Form1.DataGridView1.Left = 0
@@ -65,9 +68,10 @@ L0:
 
     Private Sub btnSaveToExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveToExcel.Click
 
-        ' Any cell write that fails is skipped without notice.
-        On Error Resume Next
+        ' A write that fails stops the save and is reported, as is a number with no question behind it.
+        On Error GoTo L0
         Dim p As Integer
+        If Val(txtQnum.Text) < 1 Or Val(txtQnum.Text) >= MaxQNum Then Err.Raise(9)
 
         For i As Integer = 0 To MaxSeitoNum - 1
             Exobj.WorkSheets("データ入力欄").Cells(Val(txtQnum.Text) + 1, 2).Value = Form1.DataGridView1.Item(0, i).Value
@@ -85,6 +89,9 @@ L0:
                 Exobj.WorkSheets("採点データ3").cells(i + 1, Val(txtQnum.Text) + 1).Value = p
             End If
         Next
+        Exit Sub
+L0:
+        MsgBox("採点を保存できませんでした。" & Err.Description, MsgBoxStyle.Exclamation)
 
     End Sub
 End Class

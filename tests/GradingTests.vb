@@ -18,6 +18,22 @@ Public Class GradingTests
         Return Enumerable.Range(0, 4).Select(Function(row) Grid(column, row))
     End Function
 
+    ' Presses the button; a message box that it opens is closed. Tells whether one opened.
+    Private Function OpensMessage(ByVal button As Windows.Forms.Button) As Boolean
+        Dim shown = False
+        Using timer As New Windows.Forms.Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       For Each box In Windows.Forms.Application.OpenForms.OfType(Of Windows.Forms.Form).Where(Function(f) f.Modal).ToList()
+                                           shown = True
+                                           box.Close()
+                                       Next
+                                   End Sub
+            timer.Start()
+            button.PerformClick()
+        End Using
+        Return shown
+    End Function
+
     ' Copies sample/ to a new folder, starts Form1 there, runs the job, then closes both forms.
     Private Sub InSample(ByVal job As Action(Of String))
         Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
@@ -59,6 +75,11 @@ Public Class GradingTests
                      Assert.Equal(New Object() {0.0, 2.0, 2.0}, {Grid(3, 2), Grid(4, 2), Grid(5, 2)})
                      Assert.Equal(New Object() {Nothing, Nothing, Nothing}, {Grid(3, 1), Grid(4, 1), Grid(5, 1)})
                      Assert.Null(Grid(3, 0))
+                     ' A cleared box or a number with no question leaves question 2 in the grid.
+                     For Each typed In {"", "4"}
+                         Form2.txtQnum.Text = typed
+                         Assert.Equal(3.0, Grid(0, 2))
+                     Next
                  End Sub)
     End Sub
 
@@ -76,6 +97,13 @@ Public Class GradingTests
                      Form2.btnNext.PerformClick()
                      Assert.Equal("2", Form2.txtQnum.Text)
                      Assert.Equal(3.0, Grid(0, 3))
+                     ' From a cleared box >> goes to question 1; from a number typed with a slip << goes one back.
+                     Form2.txtQnum.Text = ""
+                     Form2.btnNext.PerformClick()
+                     Assert.Equal("1", Form2.txtQnum.Text)
+                     Form2.txtQnum.Text = "2a"
+                     Form2.btnBefore.PerformClick()
+                     Assert.Equal("1", Form2.txtQnum.Text)
                  End Sub)
     End Sub
 
@@ -109,6 +137,18 @@ Public Class GradingTests
                      End Using
                      Form1.Show()
                      Assert.Equal(New Object() {1.0, 0.0, 2.0}, {Grid(3, 1), Grid(4, 1), Grid(5, 1)})
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SaveReportsAMarkItCannotScoreAndAClearedQuestionNumber()
+        InSample(Sub(folder)
+                     Form1.DataGridView1.Item(3, 1).Value = "○"
+                     Assert.True(OpensMessage(Form2.btnSaveToExcel))
+                     Form1.DataGridView1.Item(3, 1).Value = "1"
+                     Form2.txtQnum.Text = ""
+                     Assert.True(OpensMessage(Form2.btnSaveToExcel))
+                     Assert.Equal("1 青木", ToraSaiten.Exobj.WorkSheets("採点データ1").Cells(2, 1).Value)
                  End Sub)
     End Sub
 
